@@ -1,9 +1,8 @@
 Namespace PRIMA
 Module Main
-	''' <summary>
-	''' Empty body: if this is the startup object, the program exits immediately.
-	''' </summary>
 	Sub main()
+        common.m_cDB2 = common.m_cDB
+        If common_db.SQLiteConectOpen() Then common_db.SQLiteDisConect()
     End Sub
 End Module
 End Namespace
