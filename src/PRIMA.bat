@@ -1,0 +1,3 @@
+#!/bin/sh
+:; exec mono PRIMA.exe "$@"
+@start "" PRIMA.exe
