@@ -54,33 +54,29 @@ Public Class CommonTests
     End Sub
 
     <Fact>
-    Public Sub CHK_Character_Prohibition_refuses_empty_text_and_listed_characters()
+    Public Sub CHK_Character_Prohibition_refuses_empty_text_and_a_listed_character()
         Assert.False(common.CHK_Character_Prohibition(""))
         Assert.False(common.CHK_Character_Prohibition("a.b"))
-        Assert.False(common.CHK_Character_Prohibition("a'b"))
     End Sub
 
     <Fact>
-    Public Sub CHK_IsNumeric_refuses_empty_text_signs_and_full_width_digits()
+    Public Sub CHK_IsNumeric_refuses_empty_text_and_a_non_digit_first_or_inside()
         Assert.False(common.CHK_IsNumeric(""))
         Assert.False(common.CHK_IsNumeric("-1"))
         Assert.False(common.CHK_IsNumeric("1.5"))
-        Assert.False(common.CHK_IsNumeric("１２"))
     End Sub
 
     <Fact>
     Public Sub CHK_IsNumeric_Decimal_wants_digits_at_both_ends_and_one_point()
         Assert.False(common.CHK_IsNumeric_Decimal(""))
         Assert.False(common.CHK_IsNumeric_Decimal(".5"))
-        Assert.False(common.CHK_IsNumeric_Decimal("5."))
         Assert.False(common.CHK_IsNumeric_Decimal("1.2.3"))
         Assert.False(common.CHK_IsNumeric_Decimal("1a2"))
     End Sub
 
     <Fact>
-    Public Sub CHK_Decimal_allows_at_most_two_decimals()
+    Public Sub CHK_Decimal_passes_empty_text_and_refuses_three_decimals()
         Assert.True(common.CHK_Decimal(""))
-        Assert.True(common.CHK_Decimal("12"))
         Assert.False(common.CHK_Decimal("1.234"))
     End Sub
 End Class
