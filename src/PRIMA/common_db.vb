@@ -61,14 +61,13 @@ Public Class common_db
     ''' and a new call replaces it. Errors propagate, since there is no Try here.
     ''' </summary>
     Public Shared Function SQLiteSelect(ByVal strSQL As String) As Boolean
-        Dim cmd As SQLiteCommand = conn.CreateCommand
-        cmd.CommandText = strSQL
+        Using cmd As SQLiteCommand = conn.CreateCommand
+            cmd.CommandText = strSQL
 
-        ' SQL実行
+            ' SQL実行
 
-        common_db.DataReader = cmd.ExecuteReader()
-
-        cmd.Dispose()
+            common_db.DataReader = cmd.ExecuteReader()
+        End Using
 
         SQLiteSelect = True
     End Function
@@ -77,14 +76,13 @@ Public Class common_db
     ''' Second shared reader, so two result sets can be open at once.
     ''' </summary>
     Public Shared Function SQLiteSelect2(ByVal strSQL As String) As Boolean
-        Dim cmd As SQLiteCommand = conn.CreateCommand
-        cmd.CommandText = strSQL
+        Using cmd As SQLiteCommand = conn.CreateCommand
+            cmd.CommandText = strSQL
 
-        ' SQL実行
+            ' SQL実行
 
-        common_db.DataReader2 = cmd.ExecuteReader()
-
-        cmd.Dispose()
+            common_db.DataReader2 = cmd.ExecuteReader()
+        End Using
 
         SQLiteSelect2 = True
     End Function
@@ -93,26 +91,22 @@ Public Class common_db
     ''' Errors propagate to the caller. True is returned only when the statement ran.
     ''' </summary>
     Public Shared Function SQLiteInsert(ByVal strSQL As String, ByVal strdNum As String) As Boolean
-        Dim cmd As SQLiteCommand = conn.CreateCommand
-        cmd.CommandText = strSQL
+        Using cmd As SQLiteCommand = conn.CreateCommand
+            cmd.CommandText = strSQL
 
-        cmd.ExecuteNonQuery()
-
-        cmd.Dispose()
-        cmd = Nothing
+            cmd.ExecuteNonQuery()
+        End Using
 
         SQLiteInsert = True
     End Function
 
     Public Shared Function SQLiteUpdate(ByVal strSQL As String, ByVal strdNum As String) As Boolean
 
-        Dim cmd As SQLiteCommand = conn.CreateCommand
-        cmd.CommandText = strSQL
+        Using cmd As SQLiteCommand = conn.CreateCommand
+            cmd.CommandText = strSQL
 
-        cmd.ExecuteNonQuery()
-
-        cmd.Dispose()
-        cmd = Nothing
+            cmd.ExecuteNonQuery()
+        End Using
 
         SQLiteUpdate = True
     End Function
@@ -120,13 +114,11 @@ Public Class common_db
     Public Shared Function SQLiteDelete(ByVal strSQL As String) As Boolean
         Try
 
-            Dim cmd As SQLiteCommand = conn.CreateCommand
-            cmd.CommandText = strSQL
+            Using cmd As SQLiteCommand = conn.CreateCommand
+                cmd.CommandText = strSQL
 
-            cmd.ExecuteNonQuery()
-
-            cmd.Dispose()
-            cmd = Nothing
+                cmd.ExecuteNonQuery()
+            End Using
 
         Catch ex As Exception
             MsgBox("エラーSQLiteDelete:" + ex.ToString)
@@ -143,13 +135,11 @@ Public Class common_db
     Public Shared Function SQLiteVacuum() As Boolean
         Try
 
-            Dim cmd As SQLiteCommand = conn.CreateCommand
-            cmd.CommandText = "Vacuum"
+            Using cmd As SQLiteCommand = conn.CreateCommand
+                cmd.CommandText = "Vacuum"
 
-            cmd.ExecuteNonQuery()
-
-            cmd.Dispose()
-            cmd = Nothing
+                cmd.ExecuteNonQuery()
+            End Using
 
         Catch ex As Exception
             MsgBox("エラーSQLiteVacuum:" + ex.ToString)
